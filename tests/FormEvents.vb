@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Raises the forms' events as Windows Forms does, and closes the message box that a refused value opens.
+''' Raises the forms' events as Windows Forms does, closes the message box that a refused value opens, and starts the program.
 ''' </summary>
 Module FormEvents
 
