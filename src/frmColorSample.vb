@@ -200,7 +200,7 @@ Public Class frmColorSample
     '''   入力内容検証処理（入力が正しくない場合は、フォーカス移動をキャンセル）
     ''' </summary>
     Private Sub txtRed_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtRed.Validating
-        ' The checks run in this order so CInt sees only nonblank numeric text. The range test
+        ' The checks run in this order so CDbl sees only nonblank numeric text. The range test
         ' applies to the rounded value, so 255.4 passes as 255 and 255.6 is refused.
         Dim strMsg As String
         strMsg = "0～255 の間で数値を入力してください"
@@ -216,7 +216,7 @@ Public Class frmColorSample
             MsgBox(strMsg, vbCritical, mcst_strProgramName)
             e.Cancel = True
         '整数入力チェック
-        ElseIf CInt(txtRed.Text) > 255 OrElse CInt(txtRed.Text) < 0 Then
+        ElseIf Math.Round(CDbl(txtRed.Text)) > 255 OrElse Math.Round(CDbl(txtRed.Text)) < 0 Then
             MsgBox(strMsg, vbCritical, mcst_strProgramName)
             e.Cancel = True
         End If
@@ -241,7 +241,7 @@ Public Class frmColorSample
             MsgBox(strMsg, vbCritical, mcst_strProgramName)
             e.Cancel = True
         '整数入力チェック
-        ElseIf CInt(txtGreen.Text) > 255 OrElse CInt(txtGreen.Text) < 0 Then
+        ElseIf Math.Round(CDbl(txtGreen.Text)) > 255 OrElse Math.Round(CDbl(txtGreen.Text)) < 0 Then
             MsgBox(strMsg, vbCritical, mcst_strProgramName)
             e.Cancel = True
         End If
@@ -266,7 +266,7 @@ Public Class frmColorSample
             MsgBox(strMsg, vbCritical, mcst_strProgramName)
             e.Cancel = True
         '整数入力チェック
-        ElseIf CInt(txtBlue.Text) > 255 OrElse CInt(txtBlue.Text) < 0 Then
+        ElseIf Math.Round(CDbl(txtBlue.Text)) > 255 OrElse Math.Round(CDbl(txtBlue.Text)) < 0 Then
             MsgBox(strMsg, vbCritical, mcst_strProgramName)
             e.Cancel = True
         End If

@@ -37,7 +37,7 @@ Public Class frmColorSampleTests
         Using frm As New frmColorSample("Sample_1")
             frm.Show()
             frm.txtGreen.Focus()
-            For Each typed In {"", "abc", "255.6", "-1"}
+            For Each typed In {"", "abc", "255.6", "-1", "9999999999"}
                 frm.txtGreen.Text = typed
                 Assert.Equal({Refusal}, MessageBoxesOf(Sub() frm.txtRed.Focus()))
                 Assert.Same(frm.txtGreen, frm.ActiveControl)
@@ -46,6 +46,12 @@ Public Class frmColorSampleTests
             frm.txtGreen.Text = "255.4"
             Assert.Empty(MessageBoxesOf(Sub() frm.txtRed.Focus()))
             Assert.Equal(255, frm.trcGreen.Value)
+            For Each box In {frm.txtRed, frm.txtBlue}
+                box.Focus()
+                box.Text = "9999999999"
+                Assert.Equal({Refusal}, MessageBoxesOf(Sub() frm.txtGreen.Focus()))
+                box.Text = "0"
+            Next
         End Using
     End Sub
 
