@@ -35,7 +35,7 @@ Partial Class frmColorSample
         Me.trcRed = New System.Windows.Forms.TrackBar
         Me.lblHex = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
-        Me.lblOct = New System.Windows.Forms.Label
+        Me.lblDec = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         CType(Me.trcBlue, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.trcGreen, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -163,14 +163,14 @@ Partial Class frmColorSample
         Me.Label1.TabIndex = 25
         Me.Label1.Text = "10進"
         '
-        'lblOct
+        'lblDec
         '
-        Me.lblOct.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblOct.Location = New System.Drawing.Point(47, 88)
-        Me.lblOct.Name = "lblOct"
-        Me.lblOct.Size = New System.Drawing.Size(176, 15)
-        Me.lblOct.TabIndex = 26
-        Me.lblOct.Text = "(0,0,0)"
+        Me.lblDec.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblDec.Location = New System.Drawing.Point(47, 88)
+        Me.lblDec.Name = "lblDec"
+        Me.lblDec.Size = New System.Drawing.Size(176, 15)
+        Me.lblDec.TabIndex = 26
+        Me.lblDec.Text = "(0,0,0)"
         '
         'Label3
         '
@@ -188,7 +188,7 @@ Partial Class frmColorSample
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(223, 214)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.lblOct)
+        Me.Controls.Add(Me.lblDec)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblHex)
         Me.Controls.Add(Me.txtBlue)
@@ -225,6 +225,6 @@ Partial Class frmColorSample
     Friend WithEvents trcRed As System.Windows.Forms.TrackBar
     Friend WithEvents lblHex As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents lblOct As System.Windows.Forms.Label
+    Friend WithEvents lblDec As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
 End Class

@@ -34,7 +34,7 @@ Public Class frmColorSample
     '''   フォーム座標移動
     ''' </summary>
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, lblRed.MouseMove, lblGreen.MouseMove, _
-        lblBlue.MouseMove, lblHex.MouseMove, Label1.MouseMove, lblOct.MouseMove, _
+        lblBlue.MouseMove, lblHex.MouseMove, Label1.MouseMove, lblDec.MouseMove, _
         Label3.MouseMove, lblColorChart.MouseMove
 
         '左クリックされている場合
@@ -50,7 +50,7 @@ Public Class frmColorSample
     '''   マウスポイントの座標記録
     ''' </summary>
     Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, lblRed.MouseDown, lblGreen.MouseDown, _
-        lblBlue.MouseDown, lblHex.MouseDown, Label1.MouseDown, lblOct.MouseDown, _
+        lblBlue.MouseDown, lblHex.MouseDown, Label1.MouseDown, lblDec.MouseDown, _
         Label3.MouseDown, lblColorChart.MouseDown
 
         'マウスポイントの座標を記録する
@@ -162,7 +162,7 @@ Public Class frmColorSample
         '第一引数～第三引数はRGB値をそのまま指定する
         lblColorChart.BackColor = Color.FromArgb(trcRed.Value, trcGreen.Value, trcBlue.Value)
         'RegBの縦軸をラベル形式で表示
-        lblOct.Text = "(" & trcRed.Value & "," & trcGreen.Value & "," & trcBlue.Value & ")"
+        lblDec.Text = "(" & trcRed.Value & "," & trcGreen.Value & "," & trcBlue.Value & ")"
         ' Hex does not pad, so (255,10,0) shows as (FF,A,0).
         lblHex.Text = "(" & Hex(trcRed.Value) & "," & Hex(trcGreen.Value) & "," & Hex(trcBlue.Value) & ")"
         '----- 

@@ -9,7 +9,7 @@ Public Class frmColorSampleTests
             frm.trcGreen.Value = 10
             Raise(frm.trcGreen, "OnScroll", EventArgs.Empty)
             Assert.Equal(Color.FromArgb(255, 10, 0), frm.lblColorChart.BackColor)
-            Assert.Equal("(255,10,0)", frm.lblOct.Text)
+            Assert.Equal("(255,10,0)", frm.lblDec.Text)
             Assert.Equal("(FF,A,0)", frm.lblHex.Text)
             Assert.Equal({"255", "10", "0"}, {frm.txtRed.Text, frm.txtGreen.Text, frm.txtBlue.Text})
             Assert.Equal({Color.FromArgb(255, 0, 0), Color.FromArgb(0, 10, 0), Color.FromArgb(0, 0, 0)},
@@ -28,7 +28,7 @@ Public Class frmColorSampleTests
             frm.txtRed.Focus()
             Assert.Equal(13, frm.trcBlue.Value)
             Assert.Equal("13", frm.txtBlue.Text)
-            Assert.Equal("(0,0,13)", frm.lblOct.Text)
+            Assert.Equal("(0,0,13)", frm.lblDec.Text)
         End Using
     End Sub
 
@@ -94,7 +94,7 @@ Public Class frmColorSampleTests
     Public Sub Drag_ByTheFormOrAnyLabelMovesTheWindowByTheDistance()
         Using frm As New frmColorSample("Sample_1")
             frm.Show()
-            Dim grips As Control() = {frm, frm.lblRed, frm.lblGreen, frm.lblBlue, frm.lblHex, frm.Label1, frm.lblOct, frm.Label3, frm.lblColorChart}
+            Dim grips As Control() = {frm, frm.lblRed, frm.lblGreen, frm.lblBlue, frm.lblHex, frm.Label1, frm.lblDec, frm.Label3, frm.lblColorChart}
             For Each c In grips
                 frm.Location = New Point(100, 100)
                 Raise(c, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
